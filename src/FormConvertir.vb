@@ -97,7 +97,9 @@ Public Class FormConvertir
 
     ''' <summary>
     ''' Results are written from KeyUp, not TextChanged. Filling the sibling boxes by code therefore
-    ''' does not run their own conversion, and the boxes never update each other in a loop.
+    ''' does not run their own conversion, and the boxes never update each other in a loop. A box
+    ''' converts only once the user has edited it: a Tab released in a box filled by code would
+    ''' otherwise convert its rounded result back.
     ''' </summary>
     Private Sub Txt_Grammes_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Txt_Grammes.KeyUp
         'calcul des onces
@@ -106,7 +108,7 @@ Public Class FormConvertir
             ' pas de focus on nettoie
             Txt_Onces.Text = ""
             Txt_Kilogrammes.Text = ""
-        Else
+        ElseIf Txt_Grammes.Modified Then
             ' Emptying the box clears its siblings instead of trying to parse an empty string.
             If Txt_Grammes.Text = "" Then
                 Txt_Onces.Text = ""
@@ -154,7 +156,7 @@ Public Class FormConvertir
 
             Txt_Onces.Text = ""
             Txt_Grammes.Text = ""
-        Else
+        ElseIf Txt_Kilogrammes.Modified Then
             If Txt_Kilogrammes.Text = "" Then
                 Txt_Onces.Text = ""
                 Txt_Grammes.Text = ""
@@ -191,7 +193,7 @@ Public Class FormConvertir
             ' pas de focus on nettoie
             Txt_Grammes.Text = ""
             Txt_Kilogrammes.Text = ""
-        Else
+        ElseIf Txt_Onces.Modified Then
             If Txt_Onces.Text = "" Then
                 Txt_Kilogrammes.Text = ""
                 Txt_Grammes.Text = ""
@@ -232,7 +234,7 @@ Public Class FormConvertir
             ' pas de focus on nettoie
             Txt_Pouces.Text = ""
             Txt_Metres.Text = ""
-        Else
+        ElseIf Txt_Centimetres.Modified Then
             If Txt_Centimetres.Text = "" Then
                 Txt_Pouces.Text = ""
                 Txt_Metres.Text = ""
@@ -269,7 +271,7 @@ Public Class FormConvertir
             ' pas de focus on nettoie
             Txt_Centimetres.Text = ""
             Txt_Metres.Text = ""
-        Else
+        ElseIf Txt_Pouces.Modified Then
             If Txt_Pouces.Text = "" Then
                 Txt_Centimetres.Text = ""
                 Txt_Metres.Text = ""
@@ -306,7 +308,7 @@ Public Class FormConvertir
             ' pas de focus on nettoie
             Txt_Pouces.Text = ""
             Txt_Centimetres.Text = ""
-        Else
+        ElseIf Txt_Metres.Modified Then
             If Txt_Metres.Text = "" Then
                 Txt_Centimetres.Text = ""
                 Txt_Pouces.Text = ""
@@ -342,7 +344,7 @@ Public Class FormConvertir
         If Not Txt_PoucesCarre.Focused Then
             ' pas de focus on nettoie
             Txt_dmCarre.Text = ""
-        Else
+        ElseIf Txt_PoucesCarre.Modified Then
             If Txt_PoucesCarre.Text = "" Then
                 Txt_dmCarre.Text = ""
             Else
@@ -374,7 +376,7 @@ Public Class FormConvertir
         If Not Txt_dmCarre.Focused Then
             ' pas de focus on nettoie
             Txt_PoucesCarre.Text = ""
-        Else
+        ElseIf Txt_dmCarre.Modified Then
             If Txt_dmCarre.Text = "" Then
                 Txt_PoucesCarre.Text = ""
             Else
@@ -407,7 +409,7 @@ Public Class FormConvertir
         If Not Txt_OncesPoucesCarre.Focused Then
             ' pas de focus on nettoie
             Txt_GrammesDmCarre.Text = ""
-        Else
+        ElseIf Txt_OncesPoucesCarre.Modified Then
             If Txt_OncesPoucesCarre.Text = "" Then
                 Txt_GrammesDmCarre.Text = ""
             Else
@@ -442,7 +444,7 @@ Public Class FormConvertir
         If Not Txt_GrammesDmCarre.Focused Then
             ' pas de focus on nettoie
             Txt_OncesPoucesCarre.Text = ""
-        Else
+        ElseIf Txt_GrammesDmCarre.Modified Then
             If Txt_GrammesDmCarre.Text = "" Then
                 Txt_OncesPoucesCarre.Text = ""
             Else

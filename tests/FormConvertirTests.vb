@@ -37,6 +37,8 @@ Public Class FormConvertirTests
         b.Focus()
         Application.DoEvents()
         b.Text = texte
+        ' Typing marks the box as edited; assigning Text does not.
+        b.Modified = True
         b.SelectionStart = texte.Length
         Declencher(b, "OnKeyUp", New KeyEventArgs(Keys.None))
     End Sub
@@ -59,6 +61,12 @@ Public Class FormConvertirTests
     Public Sub MasseChaqueBoiteRemplitLesDeuxAutres()
         Taper("Txt_Grammes", "100")
         Verifier("Txt_Onces", "3.53", "Txt_Kilogrammes", "0.10")
+        ' Tab into the ounces box releases the key there: the typed grams stay, not 100.07.
+        Dim onces As TextBox = Controle("Txt_Onces")
+        onces.Focus()
+        Application.DoEvents()
+        Declencher(onces, "OnKeyUp", New KeyEventArgs(Keys.Tab))
+        Verifier("Txt_Grammes", "100")
         Taper("Txt_Onces", "2")
         Verifier("Txt_Grammes", "56.70", "Txt_Kilogrammes", "0.06")
         Taper("Txt_Kilogrammes", "1")
