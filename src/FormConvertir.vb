@@ -118,11 +118,9 @@ Public Class FormConvertir
                     ' 100 g gives 3.53 oz and 0.10 kg. Results are rounded to two decimals, so 4 g
                     ' shows as 0.00 kg. Converting a displayed value back does not return the
                     ' original: 3.53 oz gives 100.07 g.
-                    Dim m As String = Format((CDbl(Txt_Grammes.Text) * 0.0352736), "0.00")
-                    Txt_Onces.Text = m
+                    Txt_Onces.Text = Format((CDbl(Txt_Grammes.Text) * 0.0352736), "0.00")
 
-                    m = Format((CDbl(Txt_Grammes.Text) / 1000), "0.00")
-                    Txt_Kilogrammes.Text = m
+                    Txt_Kilogrammes.Text = Format((CDbl(Txt_Grammes.Text) / 1000), "0.00")
                 Catch icex As InvalidCastException
 
                     Dim p As Integer = Txt_Grammes.SelectionStart
@@ -163,11 +161,9 @@ Public Class FormConvertir
             Else
                 Try
                     ' 1 kg gives 35.27 oz and 1000.00 g.
-                    Dim m As String = Format((CDbl(Txt_Kilogrammes.Text) * 35.2736), "0.00")
-                    Txt_Onces.Text = m
+                    Txt_Onces.Text = Format((CDbl(Txt_Kilogrammes.Text) * 35.2736), "0.00")
 
-                    m = Format((CDbl(Txt_Kilogrammes.Text) * 1000), "0.00")
-                    Txt_Grammes.Text = m
+                    Txt_Grammes.Text = Format((CDbl(Txt_Kilogrammes.Text) * 1000), "0.00")
                 Catch icex As InvalidCastException
                     Dim p As Integer = Txt_Kilogrammes.SelectionStart
                     If p <> 0 Then
@@ -199,14 +195,11 @@ Public Class FormConvertir
                 Txt_Grammes.Text = ""
             Else
                 Try
-                    Dim m As String
                     ' 2 oz gives 56.70 g and 0.06 kg. 28.349 is not the exact inverse of the
                     ' factor used from grams.
-                    m = Format((CDbl(Txt_Onces.Text) * 28.349), "0.00")
-                    Txt_Grammes.Text = m
+                    Txt_Grammes.Text = Format((CDbl(Txt_Onces.Text) * 28.349), "0.00")
 
-                    m = Format((CDbl(Txt_Onces.Text) * 0.028349), "0.00")
-                    Txt_Kilogrammes.Text = m
+                    Txt_Kilogrammes.Text = Format((CDbl(Txt_Onces.Text) * 0.028349), "0.00")
                 Catch icex As InvalidCastException
 
                     Dim p As Integer = Txt_Onces.SelectionStart
@@ -241,11 +234,9 @@ Public Class FormConvertir
             Else
                 Try
                     ' 10 cm gives 3.94 in and 0.10 m.
-                    Dim m As String = Format((CDbl(Txt_Centimetres.Text) * 0.3937), "0.00")
-                    Txt_Pouces.Text = m
+                    Txt_Pouces.Text = Format((CDbl(Txt_Centimetres.Text) * 0.3937), "0.00")
 
-                    m = Format((CDbl(Txt_Centimetres.Text) / 100), "0.00")
-                    Txt_Metres.Text = m
+                    Txt_Metres.Text = Format((CDbl(Txt_Centimetres.Text) / 100), "0.00")
                 Catch icex As InvalidCastException
 
                     Dim p As Integer = Txt_Centimetres.SelectionStart
@@ -278,11 +269,9 @@ Public Class FormConvertir
             Else
                 Try
                     ' 12 in gives 30.48 cm and 0.30 m.
-                    Dim m As String = Format((CDbl(Txt_Pouces.Text) * 2.54), "0.00")
-                    Txt_Centimetres.Text = m
+                    Txt_Centimetres.Text = Format((CDbl(Txt_Pouces.Text) * 2.54), "0.00")
 
-                    m = Format((CDbl(Txt_Pouces.Text) * 0.0254), "0.00")
-                    Txt_Metres.Text = m
+                    Txt_Metres.Text = Format((CDbl(Txt_Pouces.Text) * 0.0254), "0.00")
                 Catch icex As InvalidCastException
                     Dim p As Integer = Txt_Pouces.SelectionStart
                     If p <> 0 Then
@@ -315,11 +304,9 @@ Public Class FormConvertir
             Else
                 Try
                     ' 2 m gives 78.74 in and 200.00 cm.
-                    Dim m As String = Format((CDbl(Txt_Metres.Text) * 39.37), "0.00")
-                    Txt_Pouces.Text = m
+                    Txt_Pouces.Text = Format((CDbl(Txt_Metres.Text) * 39.37), "0.00")
 
-                    m = Format((CDbl(Txt_Metres.Text) * 100), "0.00")
-                    Txt_Centimetres.Text = m
+                    Txt_Centimetres.Text = Format((CDbl(Txt_Metres.Text) * 100), "0.00")
                 Catch icex As InvalidCastException
                     Dim p As Integer = Txt_Metres.SelectionStart
                     If p <> 0 Then
@@ -350,8 +337,7 @@ Public Class FormConvertir
             Else
                 Try
                     ' 100 square inches give 6.45 dm².
-                    Dim m As String = Format((CDbl(Txt_PoucesCarre.Text) * 0.064516), "0.00")
-                    Txt_dmCarre.Text = m
+                    Txt_dmCarre.Text = Format((CDbl(Txt_PoucesCarre.Text) * 0.064516), "0.00")
                 Catch icex As InvalidCastException
                     Dim p As Integer = Txt_PoucesCarre.SelectionStart
                     If p <> 0 Then
@@ -383,8 +369,7 @@ Public Class FormConvertir
                 Try
                     ' This divides by the same factor used from square inches, so 10 dm² give
                     ' 155.00.
-                    Dim m As String = Format((CDbl(Txt_dmCarre.Text) / 0.064516), "0.00")
-                    Txt_PoucesCarre.Text = m
+                    Txt_PoucesCarre.Text = Format((CDbl(Txt_dmCarre.Text) / 0.064516), "0.00")
                 Catch icex As InvalidCastException
                     Dim p As Integer = Txt_dmCarre.SelectionStart
                     If p <> 0 Then
@@ -419,8 +404,7 @@ Public Class FormConvertir
                 'et multiplier par 3,0515.
                 Try
                     ' An input of 1 gives 3.05 g/dm².
-                    Dim m As String = Format((CDbl(Txt_OncesPoucesCarre.Text) * 3.0515), "0.00")
-                    Txt_GrammesDmCarre.Text = m
+                    Txt_GrammesDmCarre.Text = Format((CDbl(Txt_OncesPoucesCarre.Text) * 3.0515), "0.00")
                 Catch icex As InvalidCastException
                     Dim p As Integer = Txt_OncesPoucesCarre.SelectionStart
                     If p <> 0 Then
@@ -451,8 +435,7 @@ Public Class FormConvertir
                 Try
                     ' This is the inverse of the factor used from the other box: 10 g/dm² give
                     ' 3.28.
-                    Dim m As String = Format((CDbl(Txt_GrammesDmCarre.Text) / 3.0515), "0.00")
-                    Txt_OncesPoucesCarre.Text = m
+                    Txt_OncesPoucesCarre.Text = Format((CDbl(Txt_GrammesDmCarre.Text) / 3.0515), "0.00")
                 Catch icex As InvalidCastException
                     Dim p As Integer = Txt_GrammesDmCarre.SelectionStart
                     If p <> 0 Then
