@@ -58,7 +58,7 @@ Partial Class FormConvertir
         Me.Lbl_Masse = New System.Windows.Forms.Label
         Me.Lbl_Surface = New System.Windows.Forms.Label
         Me.Lbl_Envergure = New System.Windows.Forms.Label
-        Me.Label1 = New System.Windows.Forms.Label
+        Me.Lbl_Transparence = New System.Windows.Forms.Label
         CType(Me.TrackBar_Transparence, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox_convertisseur.SuspendLayout()
         Me.Panel_Geometrie.SuspendLayout()
@@ -369,14 +369,14 @@ Partial Class FormConvertir
         Me.Lbl_Envergure.TabIndex = 20
         Me.Lbl_Envergure.Text = "Envergure (cm):"
         '
-        'Label1
+        'Lbl_Transparence
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(18, 316)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(76, 13)
-        Me.Label1.TabIndex = 25
-        Me.Label1.Text = "Transparence:"
+        Me.Lbl_Transparence.AutoSize = True
+        Me.Lbl_Transparence.Location = New System.Drawing.Point(18, 316)
+        Me.Lbl_Transparence.Name = "Lbl_Transparence"
+        Me.Lbl_Transparence.Size = New System.Drawing.Size(76, 13)
+        Me.Lbl_Transparence.TabIndex = 25
+        Me.Lbl_Transparence.Text = "Transparence:"
         '
         'FormConvertir
         '
@@ -384,7 +384,7 @@ Partial Class FormConvertir
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(623, 375)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Lbl_Transparence)
         Me.Controls.Add(Me.Panel_Geometrie)
         Me.Controls.Add(Me.GroupBox_convertisseur)
         Me.Controls.Add(Me.TrackBar_Transparence)
@@ -440,6 +440,6 @@ Partial Class FormConvertir
     Friend WithEvents Txt_Surface As System.Windows.Forms.TextBox
     Friend WithEvents Txt_Masse As System.Windows.Forms.TextBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Transparence As System.Windows.Forms.Label
 
 End Class
